@@ -24,7 +24,7 @@ Public Class FPrincipal
     ''' WithEvents: assigning a new instance in the menu handlers moves the event handlers to it.
     ''' Only the latest FListadoTotalEditar and FConf raise the handled events.
     ''' </summary>
-    Private WithEvents FListadoTotalEditar As FListadoTotalEditar
+    Private WithEvents FListadoTotalEditar As FListadoTotalEditado
     Private WithEvents FConf As FConf
 
 
@@ -916,7 +916,7 @@ Public Class FPrincipal
     End Sub
 
     Private Sub VerListadoDeFechasToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VerListadoDeFechasToolStripMenuItem.Click
-        Me.FListadoTotalEditar = New FListadoTotalEditar(ConexionBD)
+        Me.FListadoTotalEditar = New FListadoTotalEditado(ConexionBD)
         Me.FListadoTotalEditar.Show()
     End Sub
 
