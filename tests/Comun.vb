@@ -40,7 +40,7 @@ Friend Module Comun
     ''' <summary>
     ''' Answers the windows opened while it lives: a timer of the test's thread ticks inside their
     ''' modal loops and hands each open form to the responder. Message boxes are answered with
-    ''' OK, or with the button named by Boton, and their captions are kept in Avisos.
+    ''' OK, and their captions are kept in Avisos.
     ''' </summary>
     Friend Class Dialogos
         Implements IDisposable
@@ -48,7 +48,6 @@ Friend Module Comun
         Private WithEvents Temporizador As New Timer With {.Interval = 100}
         Private ReadOnly Responder As Action(Of Form)
         Public ReadOnly Avisos As New List(Of String)
-        Public Boton As String = "Yes"
 
         Sub New(Optional ByVal responder As Action(Of Form) = Nothing)
             Me.Responder = responder
@@ -60,7 +59,7 @@ Friend Module Comun
                 If Ventana.GetType().Name = "MessageBoxForm" Then
                     Avisos.Add(Ventana.Text)
                     For Each Control As Control In Ventana.Controls
-                        If TypeOf Control Is Button AndAlso (Control.Text.Replace("&", "") = Boton Or Control.Text = "OK") Then
+                        If TypeOf Control Is Button AndAlso Control.Text = "OK" Then
                             CType(Control, Button).PerformClick()
                         End If
                     Next
