@@ -5,6 +5,11 @@
 Friend Module Comun
 
     ''' <summary>
+    ''' The tests' output folder, where the schemas and sounds are copied.
+    ''' </summary>
+    Friend ReadOnly Salida As String = IO.Path.GetDirectoryName(GetType(Comun).Assembly.Location)
+
+    ''' <summary>
     ''' A new folder holding the databases made from the given schemas, as "file.mdb=schema.sql".
     ''' </summary>
     Function Carpeta(ByVal ParamArray bases() As String) As String
@@ -14,7 +19,7 @@ Friend Module Comun
             Dim Partes() As String = Base.Split("="c)
             Using Conexion As New SqliteConnection("Data Source=" & IO.Path.Combine(Ruta, Partes(0)))
                 Conexion.Open()
-                Dim Comando As New SqliteCommand(IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, Partes(1))), Conexion)
+                Dim Comando As New SqliteCommand(IO.File.ReadAllText(IO.Path.Combine(Salida, Partes(1))), Conexion)
                 Comando.ExecuteNonQuery()
             End Using
         Next

@@ -11,13 +11,17 @@ Public Class ArranqueTests
     End Function
 
     ''' <summary>
-    ''' A program folder with the shipped database 2.0, its language already chosen unless 0.
+    ''' A program folder with the shipped database 2.0, its language already chosen unless 0, and
+    ''' the settings read from it.
     ''' </summary>
     Friend Shared Sub Preparar(Optional ByVal idioma As Integer = 1, Optional ByVal otras As String = Nothing)
         MPrincipal.path = Carpeta(("BDRecdCump2.mdb=BDRecdCump2.sql," & otras).TrimEnd(","c).Split(","c))
         Sql(Fichero("BDRecdCump2.mdb"), "UPDATE Datos SET Dato = @p0 WHERE TipoDato = 'Idioma'", idioma)
         MPrincipal.ControlBaseDatos = True
         MPrincipal.ControlBaseDatos2 = True
+        ' What ControlBD reads from the shipped Datos.
+        MPrincipal.NIdioma = idioma
+        MPrincipal.MostrarFechas = 1
     End Sub
 
     Private Function Dato(ByVal tipo As String) As String
@@ -48,7 +52,7 @@ Public Class ArranqueTests
     Public Sub Settings_AskForTheLanguageOnce_AndTakeTheDefaultSounds()
         Preparar(0)
         For Each Sonido As String In {"pre.wav", "df.wav"}
-            IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, Sonido), Fichero(Sonido))
+            IO.File.Copy(IO.Path.Combine(Salida, Sonido), Fichero(Sonido))
         Next
         Using New Dialogos(Sub(f) If TypeOf f Is FSelectIdioma Then CType(f, FSelectIdioma).btnvalencia.PerformClick())
             Call New ControlBD().ShowDialog()
