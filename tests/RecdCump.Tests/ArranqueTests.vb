@@ -24,6 +24,18 @@ Public Class ArranqueTests
         MPrincipal.MostrarFechas = 1
     End Sub
 
+    ''' <summary>
+    ''' Stops the notice timers of a tray window, which would go on ticking in the next test's
+    ''' windows.
+    ''' </summary>
+    Friend Shared Sub PararAvisos(ByVal bandeja As FPrincipal)
+        For Each Campo As Reflection.FieldInfo In GetType(FPrincipal).GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            If Campo.FieldType Is GetType(Timer) Then
+                CType(Campo.GetValue(bandeja), Timer).Stop()
+            End If
+        Next
+    End Sub
+
     Private Function Dato(ByVal tipo As String) As String
         Return Sql(Fichero("BDRecdCump2.mdb"), "SELECT Dato FROM Datos WHERE TipoDato = @p0", tipo).Rows(0)(0) & ""
     End Function

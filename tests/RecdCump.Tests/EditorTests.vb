@@ -70,12 +70,7 @@ Public Class EditorTests
             Bandeja.VerListadoDeFechasToolStripMenuItem.PerformClick()
             Escribir(Application.OpenForms("FListadoTotalEditado"), True, "Marta", Format(Today, "dd/MM/") & "2000")
             Assert.Equal("Recuerda Cumpleaños (Número mensajes hoy: 1)", Bandeja.NotifyIcon1.Text)
-            ' Its notice timers would go on ticking in the next test's windows.
-            For Each Campo As Reflection.FieldInfo In GetType(FPrincipal).GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                If Campo.FieldType Is GetType(Timer) Then
-                    CType(Campo.GetValue(Bandeja), Timer).Stop()
-                End If
-            Next
+            ArranqueTests.PararAvisos(Bandeja)
         End Using
     End Sub
 
