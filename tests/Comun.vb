@@ -45,7 +45,7 @@ Friend Module Comun
     ''' <summary>
     ''' Answers the windows opened while it lives: a timer of the test's thread ticks inside their
     ''' modal loops and hands each open form to the responder. Message boxes are answered with
-    ''' OK, and their captions are kept in Avisos.
+    ''' their OK or Yes button, and their captions are kept in Avisos.
     ''' </summary>
     Friend Class Dialogos
         Implements IDisposable
@@ -63,11 +63,7 @@ Friend Module Comun
             For Each Ventana As Form In New ArrayList(Application.OpenForms)
                 If Ventana.GetType().Name = "MessageBoxForm" Then
                     Avisos.Add(Ventana.Text)
-                    For Each Control As Control In Ventana.Controls
-                        If TypeOf Control Is Button AndAlso Control.Text = "OK" Then
-                            CType(Control, Button).PerformClick()
-                        End If
-                    Next
+                    CType(Ventana.AcceptButton, Button).PerformClick()
                 ElseIf Responder IsNot Nothing Then
                     Responder(Ventana)
                 End If

@@ -21,6 +21,7 @@ Public Class ArranqueTests
         MPrincipal.ControlBaseDatos2 = True
         ' What ControlBD reads from the shipped Datos.
         MPrincipal.NIdioma = idioma
+        MPrincipal.NIdiomaModf = idioma
         MPrincipal.MostrarFechas = 1
     End Sub
 
@@ -36,7 +37,7 @@ Public Class ArranqueTests
         Next
     End Sub
 
-    Private Function Dato(ByVal tipo As String) As String
+    Friend Shared Function Dato(ByVal tipo As String) As String
         Return Sql(Fichero("BDRecdCump2.mdb"), "SELECT Dato FROM Datos WHERE TipoDato = @p0", tipo).Rows(0)(0) & ""
     End Function
 

@@ -45,6 +45,26 @@ Public Class BandejaTests
     End Sub
 
     <Fact>
+    Public Sub Settings_SaveTheInterval_AndDeleteTheValencianEntries()
+        ArranqueTests.Preparar()
+        Cumple("Hoy", 0)
+        Cumple("Avui", 0, 2)
+        Dim Bandeja As New FPrincipal
+        Using New Dialogos
+            Bandeja.Show()
+            Bandeja.ConfiguraciónToolStripMenuItem.PerformClick()
+            Dim Conf As FConf = Application.OpenForms("FConf")
+            Conf.TabControl1.SelectedTab = Conf.TabPage6
+            Conf.btnregVAL.PerformClick()
+            Conf.RadioButton1.Checked = True
+            Conf.btnAceptar.PerformClick()
+            ArranqueTests.PararAvisos(Bandeja)
+        End Using
+        Assert.Equal("1", ArranqueTests.Dato("Tiempo1"))
+        Assert.Equal("1", Sql(ArranqueTests.Fichero("BDRecdCump2.mdb"), "SELECT group_concat(Nidioma) FROM Fechas").Rows(0)(0))
+    End Sub
+
+    <Fact>
     Public Sub Help_HandsTheFaqToTheDesktop_AndTellsOfAMissingManual()
         ArranqueTests.Preparar()
         IO.File.WriteAllText(ArranqueTests.Fichero("FAQ.pdf"), "%PDF-1.4")
