@@ -10,6 +10,13 @@ Friend Module Comun
     Friend ReadOnly Salida As String = IO.Path.GetDirectoryName(GetType(Comun).Assembly.Location)
 
     ''' <summary>
+    ''' A file of the program folder that MPrincipal.path names.
+    ''' </summary>
+    Function Fichero(ByVal nombre As String) As String
+        Return IO.Path.Combine(MPrincipal.path, nombre)
+    End Function
+
+    ''' <summary>
     ''' A new folder holding the databases made from the given schemas, as "file.mdb=schema.sql".
     ''' </summary>
     Function Carpeta(ByVal ParamArray bases() As String) As String

@@ -6,10 +6,6 @@
 ''' </summary>
 Public Class ArranqueTests
 
-    Friend Shared Function Fichero(ByVal nombre As String) As String
-        Return IO.Path.Combine(MPrincipal.path, nombre)
-    End Function
-
     ''' <summary>
     ''' A program folder with the shipped database 2.0, its language already chosen unless 0, and
     ''' the settings read from it.
@@ -26,15 +22,23 @@ Public Class ArranqueTests
     End Sub
 
     ''' <summary>
-    ''' Stops the notice timers of a tray window, which would go on ticking in the next test's
-    ''' windows.
+    ''' Runs a test on a shown tray window while its windows are answered, then stops the
+    ''' window's notice timers, which would go on ticking in the next test's windows.
     ''' </summary>
-    Friend Shared Sub PararAvisos(ByVal bandeja As FPrincipal)
-        For Each Campo As Reflection.FieldInfo In GetType(FPrincipal).GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-            If Campo.FieldType Is GetType(Timer) Then
-                CType(Campo.GetValue(bandeja), Timer).Stop()
-            End If
-        Next
+    Friend Shared Sub EnLaBandeja(ByVal prueba As Action(Of FPrincipal, Dialogos))
+        Dim Bandeja As New FPrincipal
+        Using Dialogos As New Dialogos
+            Try
+                Bandeja.Show()
+                prueba(Bandeja, Dialogos)
+            Finally
+                For Each Campo As Reflection.FieldInfo In GetType(FPrincipal).GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                    If Campo.FieldType Is GetType(Timer) Then
+                        CType(Campo.GetValue(Bandeja), Timer).Stop()
+                    End If
+                Next
+            End Try
+        End Using
     End Sub
 
     Friend Shared Function Dato(ByVal tipo As String) As String
@@ -93,7 +97,7 @@ Public Class ArranqueTests
     <Fact>
     Public Sub Welcome_ClearsItsFlagSoItShowsOnlyOnce()
         Preparar()
-        ' The balloon closes the window after its 10 seconds.
+        ' The window closes itself when its balloon closes.
         Call New FBienvenida().ShowDialog()
         Assert.Equal("False", Dato("Bienvenida"))
     End Sub

@@ -10,7 +10,7 @@ Public Class EditorTests
     ''' </summary>
     Private Shared Function Conexion() As Object
         Conexion = Activator.CreateInstance(GetType(FListadoTotalEditado).GetProperty("ConexionBD").PropertyType)
-        Conexion.ConnectionString = "Data Source=" & ArranqueTests.Fichero("BDRecdCump2.mdb")
+        Conexion.ConnectionString = "Data Source=" & Fichero("BDRecdCump2.mdb")
     End Function
 
     ''' <summary>
@@ -36,12 +36,12 @@ Public Class EditorTests
             Editor.Show()
             Escribir(Editor, True, "Marta", "31/02/2000")
             Assert.Contains("Fecha no válida:", Dialogos.Avisos)
-            Assert.Equal(0, Sql(ArranqueTests.Fichero("BDRecdCump2.mdb"), "SELECT * FROM Fechas").Rows.Count)
+            Assert.Equal(0, Sql(Fichero("BDRecdCump2.mdb"), "SELECT * FROM Fechas").Rows.Count)
             Assert.Equal(0, Actualizado)
 
             Escribir(Editor, False, "Marta", "5/7/2000")
         End Using
-        Dim Fila As DataRow = Sql(ArranqueTests.Fichero("BDRecdCump2.mdb"), "SELECT Dia, Mes, Año, Fecha2, Nidioma FROM Fechas WHERE Nombre = 'Marta'").Rows(0)
+        Dim Fila As DataRow = Sql(Fichero("BDRecdCump2.mdb"), "SELECT Dia, Mes, Año, Fecha2, Nidioma FROM Fechas WHERE Nombre = 'Marta'").Rows(0)
         Assert.Equal("5 7 2000 07/05/2000 1", String.Join(" ", Fila.ItemArray))
         Assert.Equal(1, Actualizado)
     End Sub
@@ -50,28 +50,26 @@ Public Class EditorTests
     Public Sub DeleteValencian_KeepsTheOtherLanguages_AndClosesTheHiddenEditor()
         ArranqueTests.Preparar()
         For Idioma As Integer = 1 To 3
-            Sql(ArranqueTests.Fichero("BDRecdCump2.mdb"), "INSERT INTO Fechas (Nombre, Fecha, Nidioma) VALUES ('N', '01/01/2000', @p0)", Idioma)
+            Sql(Fichero("BDRecdCump2.mdb"), "INSERT INTO Fechas (Nombre, Fecha, Nidioma) VALUES ('N', '01/01/2000', @p0)", Idioma)
         Next
         ' As FConf does it: shown unseen, so that its Load fills the grid.
         Dim Editor As New FListadoTotalEditado(Conexion()) With {.Opacity = 0}
         Editor.Show()
         Editor.EliminarregVAL()
         Assert.True(Editor.IsDisposed)
-        Assert.Equal("1,3", Sql(ArranqueTests.Fichero("BDRecdCump2.mdb"), "SELECT group_concat(Nidioma) FROM (SELECT Nidioma FROM Fechas ORDER BY Nidioma)").Rows(0)(0))
+        Assert.Equal("1,3", Sql(Fichero("BDRecdCump2.mdb"), "SELECT group_concat(Nidioma) FROM (SELECT Nidioma FROM Fechas ORDER BY Nidioma)").Rows(0)(0))
     End Sub
 
     <Fact>
     Public Sub Tray_ABirthdayEnteredTodayInTheEditor_BecomesTodaysNotice()
         ArranqueTests.Preparar()
-        Dim Bandeja As New FPrincipal
-        Using New Dialogos
-            Bandeja.Show()
-            Assert.Equal("Recuerda Cumpleaños (Número mensajes hoy: 0)", Bandeja.NotifyIcon1.Text)
-            Bandeja.VerListadoDeFechasToolStripMenuItem.PerformClick()
-            Escribir(Application.OpenForms("FListadoTotalEditado"), True, "Marta", Format(Today, "dd/MM/") & "2000")
-            Assert.Equal("Recuerda Cumpleaños (Número mensajes hoy: 1)", Bandeja.NotifyIcon1.Text)
-            ArranqueTests.PararAvisos(Bandeja)
-        End Using
+        ArranqueTests.EnLaBandeja(
+            Sub(Bandeja, Dialogos)
+                Assert.Equal("Recuerda Cumpleaños (Número mensajes hoy: 0)", Bandeja.NotifyIcon1.Text)
+                Bandeja.VerListadoDeFechasToolStripMenuItem.PerformClick()
+                Escribir(Application.OpenForms("FListadoTotalEditado"), True, "Marta", Format(Today, "dd/MM/") & "2000")
+                Assert.Equal("Recuerda Cumpleaños (Número mensajes hoy: 1)", Bandeja.NotifyIcon1.Text)
+            End Sub)
     End Sub
 
 End Class

@@ -18,10 +18,6 @@ Public Class FPrincipalTests
         Return Ventana
     End Function
 
-    Private Function Fichero(ByVal nombre As String) As String
-        Return IO.Path.Combine(MPrincipal.path, nombre)
-    End Function
-
     <Fact>
     Public Sub Start_ChecksBothDatabasesOfItsFolder()
         Using New Dialogos
