@@ -61,7 +61,8 @@ Public Class FListadoTotalEditado
 
     Private Sub btneliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btneliminar.Click
         If DGListadoEditado.CurrentRow IsNot Nothing Then
-            DGListadoEditado.Rows.Remove(DGListadoEditado.CurrentRow)
+            ' Deleted in the data set: Guardar then deletes a stored row, and an added row is dropped.
+            CType(DGListadoEditado.CurrentRow.DataBoundItem, DataRowView).Delete()
         End If
     End Sub
 

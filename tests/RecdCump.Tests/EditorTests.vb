@@ -47,6 +47,27 @@ Public Class EditorTests
     End Sub
 
     <Fact>
+    Public Sub Delete_RemovesTheStoredEntry_AndAnAddedRowIsNotWritten()
+        ArranqueTests.Preparar()
+        For Each Nombre As String In {"Ana", "Luis"}
+            Sql(Fichero("BDRecdCump2.mdb"), "INSERT INTO Fechas (Nombre, Fecha, Nidioma) VALUES (@p0, '01/01/2000', 1)", Nombre)
+        Next
+        Dim Editor As New FListadoTotalEditado(Conexion())
+        Using New Dialogos
+            Editor.Show()
+            Editor.DGListadoEditado.CurrentCell = Editor.DGListadoEditado.Rows(0).Cells("Tipo")
+            Editor.btneliminar.PerformClick()
+            Editor.btnañadir.PerformClick()
+            Dim Fila As DataRowView = Editor.DGListadoEditado.CurrentRow.DataBoundItem
+            Fila("Nombre") = "Mala"
+            Fila("Fecha") = "3/3/2000"
+            Editor.btneliminar.PerformClick()
+            Editor.btnguardar.PerformClick()
+        End Using
+        Assert.Equal("Luis", Sql(Fichero("BDRecdCump2.mdb"), "SELECT group_concat(Nombre) FROM Fechas").Rows(0)(0))
+    End Sub
+
+    <Fact>
     Public Sub DeleteValencian_KeepsTheOtherLanguages_AndClosesTheHiddenEditor()
         ArranqueTests.Preparar()
         For Idioma As Integer = 1 To 3
