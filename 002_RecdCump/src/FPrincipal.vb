@@ -982,8 +982,9 @@ Public Class FPrincipal
     End Sub
 
     Private Sub SalirToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SalirToolStripMenuItem.Click
-        ' Hiding the icon takes it out of the tray before the form closes.
+        ' Hiding the icons takes them out of the tray before the form closes.
         NotifyIcon1.Visible = False
+        NotifyIcon2.Visible = False
         Close()
     End Sub
 #End Region

@@ -28,6 +28,18 @@ Public Class BandejaTests
     End Sub
 
     <Fact>
+    Public Sub Exit_WithNoNoticeToday_HidesBothIcons_AndClosesTheTrayWindow()
+        ArranqueTests.Preparar()
+        ArranqueTests.EnLaBandeja(
+            Sub(Bandeja, Dialogos)
+                Assert.True(Bandeja.NotifyIcon2.Visible)
+                Bandeja.SalirToolStripMenuItem.PerformClick()
+                Assert.False(Bandeja.NotifyIcon1.Visible Or Bandeja.NotifyIcon2.Visible)
+                Assert.True(Bandeja.IsDisposed)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Lists_ShowTheEntriesOfTheCurrentLanguage()
         ArranqueTests.Preparar()
         Cumple("Hoy", 0)
