@@ -14,16 +14,18 @@ Public Class EditorTests
     End Function
 
     ''' <summary>
-    ''' Types into the current row, or into a new one first, and presses Guardar.
+    ''' Types into the current row, or into a new one first, and presses Guardar unless told not to.
     ''' </summary>
-    Private Shared Sub Escribir(ByVal editor As FListadoTotalEditado, ByVal nueva As Boolean, ByVal nombre As String, ByVal fecha As String)
+    Private Shared Sub Escribir(ByVal editor As FListadoTotalEditado, ByVal nueva As Boolean, ByVal nombre As String, ByVal fecha As String, Optional ByVal guardar As Boolean = True)
         If nueva Then
             editor.btnañadir.PerformClick()
         End If
         Dim Fila As DataRowView = editor.DGListadoEditado.CurrentRow.DataBoundItem
         Fila("Nombre") = nombre
         Fila("Fecha") = fecha
-        editor.btnguardar.PerformClick()
+        If guardar Then
+            editor.btnguardar.PerformClick()
+        End If
     End Sub
 
     <Fact>
@@ -57,10 +59,7 @@ Public Class EditorTests
             Editor.Show()
             Editor.DGListadoEditado.CurrentCell = Editor.DGListadoEditado.Rows(0).Cells("Tipo")
             Editor.btneliminar.PerformClick()
-            Editor.btnañadir.PerformClick()
-            Dim Fila As DataRowView = Editor.DGListadoEditado.CurrentRow.DataBoundItem
-            Fila("Nombre") = "Mala"
-            Fila("Fecha") = "3/3/2000"
+            Escribir(Editor, True, "Mala", "3/3/2000", False)
             Editor.btneliminar.PerformClick()
             Editor.btnguardar.PerformClick()
         End Using
