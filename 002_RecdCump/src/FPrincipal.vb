@@ -302,11 +302,9 @@ Public Class FPrincipal
             mes = IIf(IsDBNull(Dato.Item("Mes")), 0, Dato.Item("Mes"))
             año = IIf(IsDBNull(Dato.Item("Año")), 0, Dato.Item("Año"))
             Dim FechaCompleta, Ahora As Date
-            ' CDate reads the text with the current culture, so day/month/year order is assumed.
-            ' The entry must form a valid date in the current year, otherwise CDate throws. For
-            ' example, 29/2 only parses in leap years, and a null day or month read as 0 never
-            ' parses.
-            FechaCompleta = CDate(dia & "/" & mes & "/" & Now.Year)
+            ' DateSerial carries a day that the month lacks this year into the next month, so 29/2
+            ' falls on 1/3 in a common year.
+            FechaCompleta = DateSerial(Now.Year, mes, dia)
             Ahora = CDate(Now.ToShortDateString)
             Dim DiadelAño As Integer
             Dim DiadelAñoFC As Integer
@@ -350,7 +348,7 @@ Public Class FPrincipal
             mes = IIf(IsDBNull(Dato.Item("Mes")), 0, Dato.Item("Mes"))
             año = IIf(IsDBNull(Dato.Item("Año")), 0, Dato.Item("Año"))
             Dim FechaCompleta, Ahora As Date
-            FechaCompleta = CDate(dia & "/" & mes & "/" & Now.Year)
+            FechaCompleta = DateSerial(Now.Year, mes, dia)
             Ahora = CDate(Now.ToShortDateString)
             Dim DiadelAño As Integer
             Dim DiadelAñoFC As Integer
@@ -390,7 +388,7 @@ Public Class FPrincipal
             mes = IIf(IsDBNull(Dato.Item("Mes")), 0, Dato.Item("Mes"))
             año = IIf(IsDBNull(Dato.Item("Año")), 0, Dato.Item("Año"))
             Dim FechaCompleta, Ahora As Date
-            FechaCompleta = CDate(dia & "/" & mes & "/" & Now.Year)
+            FechaCompleta = DateSerial(Now.Year, mes, dia)
             Ahora = CDate(Now.ToShortDateString)
             Dim DiadelAño As Integer
             Dim DiadelAñoFC As Integer
@@ -429,7 +427,7 @@ Public Class FPrincipal
             mes = IIf(IsDBNull(Dato.Item("Mes")), 0, Dato.Item("Mes"))
             año = IIf(IsDBNull(Dato.Item("Año")), 0, Dato.Item("Año"))
             Dim FechaCompleta, Ahora As Date
-            FechaCompleta = CDate(dia & "/" & mes & "/" & Now.Year)
+            FechaCompleta = DateSerial(Now.Year, mes, dia)
             Ahora = CDate(Now.ToShortDateString)
             Dim DiadelAño As Integer
             Dim DiadelAñoFC As Integer
@@ -468,7 +466,7 @@ Public Class FPrincipal
             mes = IIf(IsDBNull(Dato.Item("Mes")), 0, Dato.Item("Mes"))
             año = IIf(IsDBNull(Dato.Item("Año")), 0, Dato.Item("Año"))
             Dim FechaCompleta, Ahora As Date
-            FechaCompleta = CDate(dia & "/" & mes & "/" & Now.Year)
+            FechaCompleta = DateSerial(Now.Year, mes, dia)
             Ahora = CDate(Now.ToShortDateString)
             Dim DiadelAño As Integer
             Dim DiadelAñoFC As Integer
@@ -518,7 +516,7 @@ Public Class FPrincipal
             mes = IIf(IsDBNull(Dato.Item("Mes")), 0, Dato.Item("Mes"))
             año = IIf(IsDBNull(Dato.Item("Año")), 0, Dato.Item("Año"))
             Dim FechaCompleta, Ahora As Date
-            FechaCompleta = CDate(dia & "/" & mes & "/" & Now.Year)
+            FechaCompleta = DateSerial(Now.Year, mes, dia)
             Ahora = CDate(Now.ToShortDateString)
             Dim DiadelAño As Integer
             Dim DiadelAñoFC As Integer
@@ -545,7 +543,7 @@ Public Class FPrincipal
             Dim Medadurante As Integer
             Medadurante = Now.Year - año
             Dim FechaCompleta, Ahora As Date
-            FechaCompleta = CDate(dia & "/" & mes & "/" & Now.Year)
+            FechaCompleta = DateSerial(Now.Year, mes, dia)
             Ahora = CDate(Now.ToShortDateString)
             Dim DiadelAño As Integer
             Dim DiadelAñoFC As Integer
@@ -591,14 +589,14 @@ Public Class FPrincipal
             tipo = IIf(IsDBNull(Dato.Item("Tipo")), "", Dato.Item("Tipo"))
             nombre = IIf(IsDBNull(Dato.Item("Nombre")), 0, Dato.Item("Nombre"))
             parentesco = IIf(IsDBNull(Dato.Item("Parentesco")), "", Dato.Item("Parentesco"))
-            dia = IIf(IsDBNull(Dato.Item("Dia")), "", Dato.Item("Dia"))
-            mes = IIf(IsDBNull(Dato.Item("Mes")), "", Dato.Item("Mes"))
-            año = IIf(IsDBNull(Dato.Item("Año")), "", Dato.Item("Año"))
+            dia = IIf(IsDBNull(Dato.Item("Dia")), 0, Dato.Item("Dia"))
+            mes = IIf(IsDBNull(Dato.Item("Mes")), 0, Dato.Item("Mes"))
+            año = IIf(IsDBNull(Dato.Item("Año")), 0, Dato.Item("Año"))
             sexoE = IIf(IsDBNull(Dato.Item("sexoE")), "", Dato.Item("sexoE"))
             sexoV = IIf(IsDBNull(Dato.Item("sexoV")), "", Dato.Item("sexoV"))
             Medadurante = Now.Year - año
             Dim FechaCompleta, Ahora As Date
-            FechaCompleta = CDate(dia & "/" & mes & "/" & Now.Year)
+            FechaCompleta = DateSerial(Now.Year, mes, dia)
             Ahora = CDate(Now.ToShortDateString)
             DiadelAño = FechaCompleta.DayOfYear
             DiadelAñoFC = Ahora.DayOfYear
@@ -844,15 +842,15 @@ Public Class FPrincipal
         tipo = IIf(IsDBNull(Dato.Item("Tipo")), "", Dato.Item("Tipo"))
         nombre = IIf(IsDBNull(Dato.Item("Nombre")), 0, Dato.Item("Nombre"))
         parentesco = IIf(IsDBNull(Dato.Item("Parentesco")), "", Dato.Item("Parentesco"))
-        dia = IIf(IsDBNull(Dato.Item("Dia")), "", Dato.Item("Dia"))
-        mes = IIf(IsDBNull(Dato.Item("Mes")), "", Dato.Item("Mes"))
-        año = IIf(IsDBNull(Dato.Item("Año")), "", Dato.Item("Año"))
+        dia = IIf(IsDBNull(Dato.Item("Dia")), 0, Dato.Item("Dia"))
+        mes = IIf(IsDBNull(Dato.Item("Mes")), 0, Dato.Item("Mes"))
+        año = IIf(IsDBNull(Dato.Item("Año")), 0, Dato.Item("Año"))
         sexoE = IIf(IsDBNull(Dato.Item("sexoE")), "", Dato.Item("sexoE"))
         sexoV = IIf(IsDBNull(Dato.Item("sexoV")), "", Dato.Item("sexoV"))
         ' Example: born 1990, in 2024 the balloon says 34.
         Dim Medadurante As Integer = Now.Year - año
         Dim FechaCompleta, Ahora As Date
-        FechaCompleta = CDate(dia & "/" & mes & "/" & Now.Year)
+        FechaCompleta = DateSerial(Now.Year, mes, dia)
         Ahora = CDate(Now.ToShortDateString)
         Dim DiadelAño As Integer
         Dim DiadelAñoFC As Integer

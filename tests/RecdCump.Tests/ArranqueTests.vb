@@ -97,8 +97,12 @@ Public Class ArranqueTests
     <Fact>
     Public Sub Welcome_ClearsItsFlagSoItShowsOnlyOnce()
         Preparar()
-        ' The window closes itself when its balloon closes.
-        Call New FBienvenida().ShowDialog()
+        ' The window closes itself when its balloon closes. In the test host its dialog can end
+        ' first: hiding the icon takes the balloon away, or the next test's balloon closes it and
+        ' Mono's balloon fails while this window hides its icon.
+        Dim Bienvenida As New FBienvenida
+        Bienvenida.ShowDialog()
+        Bienvenida.NotifyIcon1.Visible = False
         Assert.Equal("False", Dato("Bienvenida"))
     End Sub
 

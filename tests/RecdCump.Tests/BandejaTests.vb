@@ -4,12 +4,12 @@
 Public Class BandejaTests
 
     ''' <summary>
-    ''' A Spanish birthday of the year 2000 a number of days from today.
+    ''' A Spanish birthday of the year 2000, or of none, a number of days from today.
     ''' </summary>
-    Private Shared Sub Cumple(ByVal nombre As String, ByVal dias As Integer, Optional ByVal idioma As Integer = 1)
+    Private Shared Sub Cumple(ByVal nombre As String, ByVal dias As Integer, Optional ByVal idioma As Integer = 1, Optional ByVal año As Object = 2000)
         Dim Fecha As Date = Today.AddDays(dias)
-        Sql(Fichero("BDRecdCump2.mdb"), "INSERT INTO Fechas (Nombre, Parentesco, Fecha, Dia, Mes, Año, Nidioma) VALUES (@p0, 'amigo', @p1, @p2, @p3, 2000, @p4)",
-            nombre, Format(Fecha, "dd/MM/") & "2000", Fecha.Day, Fecha.Month, idioma)
+        Sql(Fichero("BDRecdCump2.mdb"), "INSERT INTO Fechas (Nombre, Parentesco, Fecha, Dia, Mes, Año, Nidioma) VALUES (@p0, 'amigo', @p1, @p2, @p3, @p5, @p4)",
+            nombre, Format(Fecha, "dd/MM/") & "2000", Fecha.Day, Fecha.Month, idioma, año)
     End Sub
 
     <Fact>
@@ -24,6 +24,22 @@ Public Class BandejaTests
                 Assert.Equal("Recuerda Cumpleaños (Número mensajes hoy: 2)", Bandeja.NotifyIcon1.Text)
                 Bandeja.VerAvisosDeHoyToolStripMenuItem.PerformClick()
                 Assert.Equal("Recuerda Cumpleaños (Número mensajes hoy: 2)", Bandeja.NotifyIcon1.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Notices_OfEntriesWithoutAYear_OrOn29February_AreShown()
+        ArranqueTests.Preparar()
+        Cumple("Ana", 3, año:=DBNull.Value)
+        Cumple("Luis", 0, año:=DBNull.Value)
+        Sql(Fichero("BDRecdCump2.mdb"), "INSERT INTO Fechas (Nombre, Fecha, Dia, Mes, Año, Nidioma) VALUES ('Bisiesto', '29/02/2000', 29, 2, 2000, 1)")
+        ArranqueTests.EnLaBandeja(
+            Sub(Bandeja, Dialogos)
+                ' Each notice timer's tick, as it comes.
+                Bandeja.T_MostrarMensajesPrevioDiaFecha_P(Nothing, EventArgs.Empty)
+                Assert.EndsWith(" de Ana.", Bandeja.NotifyIcon1.BalloonTipTitle)
+                Bandeja.T_MostrarMensajesDiaFecha_P(Nothing, EventArgs.Empty)
+                Assert.StartsWith("Luis es mi amigo y hoy cumple", Bandeja.NotifyIcon1.BalloonTipTitle)
             End Sub)
     End Sub
 
