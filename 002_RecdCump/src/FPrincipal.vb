@@ -182,6 +182,9 @@ Public Class FPrincipal
             IntervaloPrevioDiaFecha()
             Intervalo_DiaFecha()
         ElseIf Seleccion1 = True Then
+            ' The advance queue was cleared with the day-of one, so its counts go with it.
+            NumeroMensajesPDF = 0
+            NumeroMensajesTotalPDF = 0
             'En el día de la fecha:
             NumeroMensajesDF = 0
             NumeroMensajeActualDF = 1
