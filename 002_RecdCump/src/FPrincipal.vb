@@ -1606,8 +1606,13 @@ Public Class FPrincipal
         End If
 
         ' DataListado is filled through QueryListado, which was fixed with the old NIdioma at
-        ' construction. This instance cannot load the entries for the new language.
-        If NIdiomaModf <> NIdioma Then 'Restart the application
+        ' construction. This instance cannot load the entries for the new language, so the program
+        ' ends and is started again by hand, as FConf's note 2 tells the user.
+        If NIdiomaModf <> NIdioma Then
+            ' The icons are hidden first, as Salir does, so that they leave the tray and the
+            ' process ends.
+            NotifyIcon1.Visible = False
+            NotifyIcon2.Visible = False
             Application.Exit()
         End If
 
