@@ -68,10 +68,10 @@ Public Class ControlBD
         ' The table needs at least 11 rows in this order.
         Fila = Filas(4)
 
-        Dim leidoBD As Integer = IIf(IsDBNull(Fila.Item("Dato")), "", Fila.Item("Dato"))
+        Dim leidoBD As Integer = IIf(IsDBNull(Fila.Item("Dato")), 0, Fila.Item("Dato"))
 
-        ' A value of 0 means no language has been chosen yet. The choice from the dialog is saved
-        ' to row 4 so the prompt only appears once.
+        ' A value of 0, or none stored, means no language has been chosen yet. The choice from the
+        ' dialog is saved to row 4 so the prompt only appears once.
         If leidoBD = 0 Then
             Me.FSelectIdioma = New FSelectIdioma
             FSelectIdioma.ShowDialog()

@@ -35,7 +35,7 @@ Public Class FBienvenida
         ' Row index 2 of Datos holds the welcome flag. With fewer than three rows this indexing
         ' throws.
         Dim CBienv As DataRow = DataDatos.Tables(0).Select()(2)
-        CompBienv = IIf(IsDBNull(CBienv.Item("Dato")) = True, "", CBienv.Item("Dato"))
+        CompBienv = IIf(IsDBNull(CBienv.Item("Dato")) = True, False, CBienv.Item("Dato"))
         Select Case CompBienv
             Case False
                 Me.Close()
