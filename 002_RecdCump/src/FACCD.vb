@@ -18,9 +18,10 @@ Public Class FACCD
     End Sub
     Private Sub btnhistver_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnhistver.Click
         ' A new history window is built on every click. ShowDialog blocks here until that window
-        ' is closed.
+        ' is closed, and a closed dialog is not disposed by itself.
         FHistVersiones = New FHistVersiones
         FHistVersiones.ShowDialog()
+        FHistVersiones.Dispose()
     End Sub
 
     Public Sub Idioma_031()
