@@ -44,10 +44,11 @@ Public Class ControlBDold10
         CalculaTotalEntradas()
 
         If N_entradas = 4 Then
+            ' From the program folder, whatever folder the program was started in.
             Try
-                Process.Start("rcUpdateBD2.exe")
+                Process.Start(path & "\rcUpdateBD2.exe")
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message, path & "\rcUpdateBD2.exe", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         Else
             controlbasedatos2 = False   'Quiere decir que la v.BD es la correct
