@@ -214,8 +214,9 @@ Public Class FPrincipal
                         pbbesp.Enabled = False
                 End Select
                 banderafija = True '<--------------------------------------------- BANDERA
-                ' Saves the path in use before this pick, so the next dialog starts from it.
-                examinitdirectory = MPrincipal.pachDBold
+                ' Saves the folder of the path in use before this pick, so the next dialog starts
+                ' in it.
+                examinitdirectory = System.IO.Path.GetDirectoryName(MPrincipal.pachDBold)
                 MPrincipal.pachDBold = OpenFileDialog.FileName
                 ' Closed before pach_manual_BD1, so this handler no longer holds the file when the
                 ' check dialog opens it.
@@ -260,7 +261,7 @@ Public Class FPrincipal
                         pbbesp.Enabled = False
                 End Select
                 banderafija = True '<--------------------------------------- BANDERA
-                examinitdirectory = MPrincipal.pachDBnew
+                examinitdirectory = System.IO.Path.GetDirectoryName(MPrincipal.pachDBnew)
                 MPrincipal.pachDBnew = OpenFileDialog.FileName
                 fileStream.Close()
                 ' Preset to 1 before the check dialog runs. Idioma_008 and Idioma_009 read
