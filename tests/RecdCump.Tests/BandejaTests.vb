@@ -8,8 +8,8 @@ Public Class BandejaTests
     ''' </summary>
     Private Shared Sub Cumple(ByVal nombre As String, ByVal dias As Integer, Optional ByVal idioma As Integer = 1, Optional ByVal año As Object = 2000)
         Dim Fecha As Date = Today.AddDays(dias)
-        Sql(Fichero("BDRecdCump2.mdb"), "INSERT INTO Fechas (Nombre, Parentesco, Fecha, Dia, Mes, Año, Nidioma) VALUES (@p0, 'amigo', @p1, @p2, @p3, @p5, @p4)",
-            nombre, Format(Fecha, "dd/MM/") & "2000", Fecha.Day, Fecha.Month, idioma, año)
+        Sql(Fichero("BDRecdCump2.mdb"), "INSERT INTO Fechas (Nombre, Parentesco, Fecha, Dia, Mes, Año, Nidioma) VALUES (@p0, @p6, @p1, @p2, @p3, @p5, @p4)",
+            nombre, Format(Fecha, "dd/MM/") & "2000", Fecha.Day, Fecha.Month, idioma, año, "amigo")
     End Sub
 
     <Fact>
@@ -32,7 +32,7 @@ Public Class BandejaTests
         ArranqueTests.Preparar()
         Cumple("Ana", 3, año:=DBNull.Value)
         Cumple("Luis", 0, año:=DBNull.Value)
-        Sql(Fichero("BDRecdCump2.mdb"), "INSERT INTO Fechas (Nombre, Fecha, Dia, Mes, Año, Nidioma) VALUES ('Bisiesto', '29/02/2000', 29, 2, 2000, 1)")
+        Sql(Fichero("BDRecdCump2.mdb"), "INSERT INTO Fechas (Nombre, Fecha, Dia, Mes, Año, Nidioma) VALUES (@p0, @p1, @p2, @p3, @p4, @p5)", "Bisiesto", "29/02/2000", 29, 2, 2000, 1)
         ArranqueTests.EnLaBandeja(
             Sub(Bandeja, Dialogos)
                 ' Each notice timer's tick, as it comes.
