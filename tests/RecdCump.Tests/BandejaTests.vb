@@ -8,8 +8,8 @@ Public Class BandejaTests
     ''' </summary>
     Private Shared Sub Cumple(ByVal nombre As String, ByVal dias As Integer, Optional ByVal idioma As Integer = 1, Optional ByVal año As Object = 2000)
         Dim Fecha As Date = Today.AddDays(dias)
-        Sql(Fichero("BDRecdCump2.mdb"), "INSERT INTO Fechas (Nombre, Parentesco, Fecha, Dia, Mes, Año, Nidioma) VALUES (@p0, @p6, @p1, @p2, @p3, @p5, @p4)",
-            nombre, Format(Fecha, "dd/MM/") & "2000", Fecha.Day, Fecha.Month, idioma, año, "amigo")
+        Sql(Fichero("BDRecdCump2.mdb"), "INSERT INTO Fechas (Nombre, Parentesco, Fecha, Dia, Mes, Año, Nidioma) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6)",
+            nombre, "amigo", Format(Fecha, "dd/MM/") & "2000", Fecha.Day, Fecha.Month, año, idioma)
     End Sub
 
     <Fact>
