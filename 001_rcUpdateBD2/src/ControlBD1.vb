@@ -80,7 +80,7 @@ Public Class ControlBD1
     ''' Setting ConnectionString throws if the connection is open, and this line sits outside the
     ''' Try, so the connection must be closed when the form loads.
     ''' </summary>
-    Private Sub ControlBD_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub ControlBD1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ''Establece la conexion con la baseBaseDatos.mdb
         conexionBD1.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & pachDBold & _
         ";Jet OLEDB:Database Password = <database-password-1>"

@@ -44,7 +44,7 @@ Public Class ControlBD2
         End Set
     End Property
 
-    Private Sub ControlBD_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub ControlBD2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ''Establece la conexion con la baseBaseDatos2.mdb
         conexionBD2.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & pachDBnew & _
         ";Jet OLEDB:Database Password = <database-password-2>"

@@ -74,7 +74,7 @@ Public Class FPrincipal
     ''' The connection strings must be set before the automatic checks below, because those checks
     ''' hand conexionBD1 and conexionBD2 to the check dialogs.
     ''' </summary>
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub FPrincipal_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' This replaces the designer connection string, building the data source from the path
         ' held in MPrincipal.pachDBold at load time.
         BaseDatos1.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" + MPrincipal.pachDBold + ";Jet OLEDB:Database Password = <DB1_PASSWORD>"

@@ -21,7 +21,7 @@ Public Class ControlBDold10
         End Set
     End Property
 
-    Private Sub ControlBD_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ControlBDold10_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Nos conectamos a la base de datos del Servidor    
         BaseDatos.ConnectionString = _

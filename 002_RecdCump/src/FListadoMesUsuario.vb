@@ -28,7 +28,7 @@ Public Class FListadoMesUsuario
     ''' The month number has to be set before Close, because the caller reads both values after the
     ''' dialog is gone.
     ''' </summary>
-    Private Sub ComboBox1_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbmeses.SelectedValueChanged
+    Private Sub cmbmeses_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbmeses.SelectedValueChanged
 
         ' Each mapping routine knows only the names of its own language, so it must match the list
         ' that Load added.

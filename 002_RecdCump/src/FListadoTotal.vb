@@ -31,7 +31,7 @@ Public Class FListadoTotal
         End Set
     End Property
 
-    Private Sub FListado_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FListadoTotal_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' This must run before the command is built, because it sets QueryListado. If NIdioma is
         ' outside 1 to 3, or FormatF is not 1 or 2 in English, the query stays empty.
