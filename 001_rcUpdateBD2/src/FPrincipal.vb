@@ -14,12 +14,12 @@ Public Class FPrincipal
     ' Adaptadores y Data Sets para BD ORIGEN "1" -> Fecha
     Dim AdapterFechas1 As New OleDb.OleDbDataAdapter
     Dim DataFechas1 As New DataSet("Fechas1")
-    Dim QueryFechas1 As New String("SELECT * FROM Fechas")
+    Dim QueryFechas1 As String = "SELECT * FROM Fechas"
     Dim CommandBFechas1 As OleDb.OleDbCommandBuilder
     ' Adaptadores y Data Sets para BD ORIGEN "1" -> Datos
     Dim AdapterDatos As New OleDb.OleDbDataAdapter
     Dim DataDatos As New DataSet("Datos")
-    Dim QueryDatos As New String("SELECT * FROM Datos")
+    Dim QueryDatos As String = "SELECT * FROM Datos"
     Dim CommandBDatos As OleDb.OleDbCommandBuilder
 
     'BASE DE DATOS DESTINO "2"*********************************************************************************************************************************
@@ -28,7 +28,7 @@ Public Class FPrincipal
     ' Adaptadores y Data Sets para BD DESTINO "2" -> Fecha
     Dim AdapterFechas2 As New OleDb.OleDbDataAdapter
     Dim DataFechas2 As New DataSet("Fechas2")
-    Dim QueryFechas2 As New String("SELECT * FROM Fechas")
+    Dim QueryFechas2 As String = "SELECT * FROM Fechas"
     Dim CommandBFechas2 As OleDb.OleDbCommandBuilder
 
     ''' <summary>
@@ -285,9 +285,6 @@ Public Class FPrincipal
     ''' disabled in the designer and is enabled only through the conf_copiar checks.
     ''' </summary>
     Private Sub btncopiar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btncopiar.Click
-        Dim estado As Boolean = True
-
-        ' estado is always True, so the second Case handles Opcionbtncopiar = True.
         Select Case Opcionbtncopiar
             Case False 'BOTÓN CERRAR
                 ' Close only starts closing the form. The lines after it in this handler still
@@ -299,7 +296,7 @@ Public Class FPrincipal
                 Catch ex As Exception
                 End Try
 
-            Case estado 'TRUE RECOLECCION DE DATOS
+            Case True 'RECOLECCION DE DATOS
                 ' Read from the checkbox at click time and stored before the copy dialog is
                 ' created.
                 If chkboxregdupl.Checked = True Then

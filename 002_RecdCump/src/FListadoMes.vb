@@ -135,8 +135,7 @@ Public Class FListadoMes
         ' Select() with no filter returns every row of the one filled table, so the count covers
         ' exactly what the grid shows.
         Dim rowsListado() As DataRow = DataListado.Tables(0).Select()
-        Dim ResultadoSelect As New Integer
-        Dim Iteraciones As New Integer
+        Dim Iteraciones As Integer
 
 
         ' For an empty result GetUpperBound(0) is -1, so the loop body never runs and Iteraciones
