@@ -73,12 +73,12 @@ Public Class FPrincipal
     Dim VectorMensajesDF As New ArrayList
 
     'Para poder ejecutar avisos múltiples una única vez dentro de el tiempo declarado:
-    Dim Variable01 As Integer = 0
+    Dim TicksEnElSegundo As Integer = 0
     ''' <summary>
     ''' Tells Post_Load whether to rebuild the advance notices as well (False) or only the day-of
     ''' notices (True).
     ''' </summary>
-    Dim Seleccion1 As Boolean = False
+    Dim SoloAvisosDeHoy As Boolean = False
 
     Public Sub New()
         InitializeComponent()
@@ -161,8 +161,8 @@ Public Class FPrincipal
 
     ''' <summary>
     ''' Rebuilds the notice queues, counts them, picks the tray icon and starts the first notice
-    ''' timer. With Seleccion1 False both queues are rebuilt and numbering restarts from 1. With
-    ''' True only the day-of queue is rebuilt.
+    ''' timer. With SoloAvisosDeHoy False both queues are rebuilt and numbering restarts from 1.
+    ''' With True only the day-of queue is rebuilt.
     ''' </summary>
     Public Sub Post_Load()
         Idioma_005()
@@ -170,7 +170,7 @@ Public Class FPrincipal
 
         'Iniciamos los valores de las varibles para contabilizar mensajes:
         'En previo cuando no se da la condición
-        If Seleccion1 = False Then
+        If SoloAvisosDeHoy = False Then
             NumeroMensajesPDF = 0
             NumeroMensajeActualPDF = 1
             NumeroMensajesTotalPDF = 0
@@ -181,7 +181,7 @@ Public Class FPrincipal
             'Si se cumplen las condiciones previo a la fecha volveremos a mostrar el aviso
             IntervaloPrevioDiaFecha()
             Intervalo_DiaFecha()
-        ElseIf Seleccion1 = True Then
+        ElseIf SoloAvisosDeHoy = True Then
             ' The advance queue was cleared with the day-of one, so its counts go with it.
             NumeroMensajesPDF = 0
             NumeroMensajesTotalPDF = 0
@@ -1035,19 +1035,19 @@ Public Class FPrincipal
     Public Sub T_ComprobarHora_P(ByVal sender As Object, ByVal e As EventArgs)
         'Cada 100 mls lanzará un test:
         If Now.ToLongTimeString = "0:00:01" Then
-            Variable01 += 1
-            ' Roughly ten ticks land inside the same second. Variable01 counts them 1, 2, 3..., so
-            ' only the first tick rebuilds the notices.
-            If Variable01 = 1 Then
+            TicksEnElSegundo += 1
+            ' Roughly ten ticks land inside the same second. TicksEnElSegundo counts them 1, 2,
+            ' 3..., so only the first tick rebuilds the notices.
+            If TicksEnElSegundo = 1 Then
                 Try
                     VectorMensajesPDF.Clear()
                     VectorMensajesDF.Clear()
                 Catch ex As Exception
 
                 End Try
-                ' Seleccion1 False makes Post_Load rebuild the advance notices as well. They are
-                ' worked out once per day, just after midnight, against the new date.
-                Seleccion1 = False
+                ' SoloAvisosDeHoy False makes Post_Load rebuild the advance notices as well. They
+                ' are worked out once per day, just after midnight, against the new date.
+                SoloAvisosDeHoy = False
                 NotifyIcon1.Visible = False
                 NotifyIcon1.Visible = True
                 Post_Load()
@@ -1056,7 +1056,7 @@ Public Class FPrincipal
         ' Resetting one second later rearms the guard for the next scheduled time. The hourly
         ' lists never use hour 0, so they never share a second with this reset.
         If Now.ToLongTimeString = "0:00:02" Then
-            Variable01 = 0
+            TicksEnElSegundo = 0
         End If
         'Avisos generales cada x tiempo:
         If NumeroMensajesTotalDF > 0 Then
@@ -1077,214 +1077,214 @@ Public Class FPrincipal
         ' guard as midnight. Hour 0 is left out because the midnight check already rebuilds then.
         Dim Hora2 As Integer = 2, Hora3 As Integer = 4, Hora4 As Integer = 6, Hora5 As Integer = 8, Hora6 As Integer = 10, Hora7 As Integer = 12, Hora8 As Integer = 14, Hora9 As Integer = 16, Hora10 As Integer = 18, Hora11 As Integer = 20, Hora12 As Integer = 22
         If Now.ToLongTimeString = Hora2 & ":" & "00" & ":" & "01" Then
-            Variable01 += 1
-            If Variable01 = 1 Then
+            TicksEnElSegundo += 1
+            If TicksEnElSegundo = 1 Then
                 Try
                     VectorMensajesPDF.Clear()
                     VectorMensajesDF.Clear()
                 Catch ex As Exception
 
                 End Try
-                ' Seleccion1 True repeats only the day-of notices. The advance queue is cleared
-                ' above and not rebuilt, so advance notices are not repeated during the day.
-                Seleccion1 = True
+                ' SoloAvisosDeHoy True repeats only the day-of notices. The advance queue is
+                ' cleared above and not rebuilt, so advance notices are not repeated during the day.
+                SoloAvisosDeHoy = True
                 NotifyIcon1.Visible = False
                 NotifyIcon1.Visible = True
                 Post_Load()
             End If
         End If
         If Now.ToLongTimeString = Hora2 & ":" & "00" & ":" & "02" Then
-            Variable01 = 0
+            TicksEnElSegundo = 0
         End If
         '4
         If Now.ToLongTimeString = Hora3 & ":" & "00" & ":" & "01" Then
-            Variable01 += 1
-            If Variable01 = 1 Then
+            TicksEnElSegundo += 1
+            If TicksEnElSegundo = 1 Then
                 Try
                     VectorMensajesPDF.Clear()
                     VectorMensajesDF.Clear()
                 Catch ex As Exception
 
                 End Try
-                Seleccion1 = True
+                SoloAvisosDeHoy = True
                 NotifyIcon1.Visible = False
                 NotifyIcon1.Visible = True
                 Post_Load()
             End If
         End If
         If Now.ToLongTimeString = Hora3 & ":" & "00" & ":" & "02" Then
-            Variable01 = 0
+            TicksEnElSegundo = 0
         End If
         '6
         If Now.ToLongTimeString = Hora4 & ":" & "00" & ":" & "01" Then
-            Variable01 += 1
-            If Variable01 = 1 Then
+            TicksEnElSegundo += 1
+            If TicksEnElSegundo = 1 Then
                 Try
                     VectorMensajesPDF.Clear()
                     VectorMensajesDF.Clear()
                 Catch ex As Exception
 
                 End Try
-                Seleccion1 = True
+                SoloAvisosDeHoy = True
                 NotifyIcon1.Visible = False
                 NotifyIcon1.Visible = True
                 Post_Load()
             End If
         End If
         If Now.ToLongTimeString = Hora4 & ":" & "00" & ":" & "02" Then
-            Variable01 = 0
+            TicksEnElSegundo = 0
         End If
         '8
         If Now.ToLongTimeString = Hora5 & ":" & "00" & ":" & "01" Then
-            Variable01 += 1
-            If Variable01 = 1 Then
+            TicksEnElSegundo += 1
+            If TicksEnElSegundo = 1 Then
                 Try
                     VectorMensajesPDF.Clear()
                     VectorMensajesDF.Clear()
                 Catch ex As Exception
 
                 End Try
-                Seleccion1 = True
+                SoloAvisosDeHoy = True
                 NotifyIcon1.Visible = False
                 NotifyIcon1.Visible = True
                 Post_Load()
             End If
         End If
         If Now.ToLongTimeString = Hora5 & ":" & "00" & ":" & "02" Then
-            Variable01 = 0
+            TicksEnElSegundo = 0
         End If
         '10
         If Now.ToLongTimeString = Hora6 & ":" & "00" & ":" & "01" Then
-            Variable01 += 1
-            If Variable01 = 1 Then
+            TicksEnElSegundo += 1
+            If TicksEnElSegundo = 1 Then
                 Try
                     VectorMensajesPDF.Clear()
                     VectorMensajesDF.Clear()
                 Catch ex As Exception
 
                 End Try
-                Seleccion1 = True
+                SoloAvisosDeHoy = True
                 NotifyIcon1.Visible = False
                 NotifyIcon1.Visible = True
                 Post_Load()
             End If
         End If
         If Now.ToLongTimeString = Hora6 & ":" & "00" & ":" & "02" Then
-            Variable01 = 0
+            TicksEnElSegundo = 0
         End If
         '12
         If Now.ToLongTimeString = Hora7 & ":" & "00" & ":" & "01" Then
-            Variable01 += 1
-            If Variable01 = 1 Then
+            TicksEnElSegundo += 1
+            If TicksEnElSegundo = 1 Then
                 Try
                     VectorMensajesPDF.Clear()
                     VectorMensajesDF.Clear()
                 Catch ex As Exception
 
                 End Try
-                Seleccion1 = True
+                SoloAvisosDeHoy = True
                 NotifyIcon1.Visible = False
                 NotifyIcon1.Visible = True
                 Post_Load()
             End If
         End If
         If Now.ToLongTimeString = Hora7 & ":" & "00" & ":" & "02" Then
-            Variable01 = 0
+            TicksEnElSegundo = 0
         End If
         '14
         If Now.ToLongTimeString = Hora8 & ":" & "00" & ":" & "01" Then
-            Variable01 += 1
-            If Variable01 = 1 Then
+            TicksEnElSegundo += 1
+            If TicksEnElSegundo = 1 Then
                 Try
                     VectorMensajesPDF.Clear()
                     VectorMensajesDF.Clear()
                 Catch ex As Exception
 
                 End Try
-                Seleccion1 = True
+                SoloAvisosDeHoy = True
                 NotifyIcon1.Visible = False
                 NotifyIcon1.Visible = True
                 Post_Load()
             End If
         End If
         If Now.ToLongTimeString = Hora8 & ":" & "00" & ":" & "02" Then
-            Variable01 = 0
+            TicksEnElSegundo = 0
         End If
         '16
         If Now.ToLongTimeString = Hora9 & ":" & "00" & ":" & "01" Then
-            Variable01 += 1
-            If Variable01 = 1 Then
+            TicksEnElSegundo += 1
+            If TicksEnElSegundo = 1 Then
                 Try
                     VectorMensajesPDF.Clear()
                     VectorMensajesDF.Clear()
                 Catch ex As Exception
 
                 End Try
-                Seleccion1 = True
+                SoloAvisosDeHoy = True
                 NotifyIcon1.Visible = False
                 NotifyIcon1.Visible = True
                 Post_Load()
             End If
         End If
         If Now.ToLongTimeString = Hora9 & ":" & "00" & ":" & "02" Then
-            Variable01 = 0
+            TicksEnElSegundo = 0
         End If
         '18
         If Now.ToLongTimeString = Hora10 & ":" & "00" & ":" & "01" Then
-            Variable01 += 1
-            If Variable01 = 1 Then
+            TicksEnElSegundo += 1
+            If TicksEnElSegundo = 1 Then
                 Try
                     VectorMensajesPDF.Clear()
                     VectorMensajesDF.Clear()
                 Catch ex As Exception
 
                 End Try
-                Seleccion1 = True
+                SoloAvisosDeHoy = True
                 NotifyIcon1.Visible = False
                 NotifyIcon1.Visible = True
                 Post_Load()
             End If
         End If
         If Now.ToLongTimeString = Hora10 & ":" & "00" & ":" & "02" Then
-            Variable01 = 0
+            TicksEnElSegundo = 0
         End If
         '20
         If Now.ToLongTimeString = Hora11 & ":" & "00" & ":" & "01" Then
-            Variable01 += 1
-            If Variable01 = 1 Then
+            TicksEnElSegundo += 1
+            If TicksEnElSegundo = 1 Then
                 Try
                     VectorMensajesPDF.Clear()
                     VectorMensajesDF.Clear()
                 Catch ex As Exception
 
                 End Try
-                Seleccion1 = True
+                SoloAvisosDeHoy = True
                 NotifyIcon1.Visible = False
                 NotifyIcon1.Visible = True
                 Post_Load()
             End If
         End If
         If Now.ToLongTimeString = Hora11 & ":" & "00" & ":" & "02" Then
-            Variable01 = 0
+            TicksEnElSegundo = 0
         End If
         '22
         If Now.ToLongTimeString = Hora12 & ":" & "00" & ":" & "01" Then
-            Variable01 += 1
-            If Variable01 = 1 Then
+            TicksEnElSegundo += 1
+            If TicksEnElSegundo = 1 Then
                 Try
                     VectorMensajesPDF.Clear()
                     VectorMensajesDF.Clear()
                 Catch ex As Exception
 
                 End Try
-                Seleccion1 = True
+                SoloAvisosDeHoy = True
                 NotifyIcon1.Visible = False
                 NotifyIcon1.Visible = True
                 Post_Load()
             End If
         End If
         If Now.ToLongTimeString = Hora12 & ":" & "00" & ":" & "02" Then
-            Variable01 = 0
+            TicksEnElSegundo = 0
         End If
     End Sub
     ''' <summary>
@@ -1294,130 +1294,130 @@ Public Class FPrincipal
     Public Sub MostrarAvisoHoy3H()
         Dim Hora2 As Integer = 3, Hora3 As Integer = 6, Hora4 As Integer = 9, Hora5 As Integer = 12, Hora6 As Integer = 15, Hora7 As Integer = 18, Hora8 As Integer = 21
         If Now.ToLongTimeString = Hora2 & ":" & "00" & ":" & "01" Then
-            Variable01 += 1
-            If Variable01 = 1 Then
+            TicksEnElSegundo += 1
+            If TicksEnElSegundo = 1 Then
                 Try
                     VectorMensajesPDF.Clear()
                     VectorMensajesDF.Clear()
                 Catch ex As Exception
 
                 End Try
-                Seleccion1 = True
+                SoloAvisosDeHoy = True
                 NotifyIcon1.Visible = False
                 NotifyIcon1.Visible = True
                 Post_Load()
             End If
         End If
         If Now.ToLongTimeString = Hora2 & ":" & "00" & ":" & "02" Then
-            Variable01 = 0
+            TicksEnElSegundo = 0
         End If
         If Now.ToLongTimeString = Hora3 & ":" & "00" & ":" & "01" Then
-            Variable01 += 1
-            If Variable01 = 1 Then
+            TicksEnElSegundo += 1
+            If TicksEnElSegundo = 1 Then
                 Try
                     VectorMensajesPDF.Clear()
                     VectorMensajesDF.Clear()
                 Catch ex As Exception
 
                 End Try
-                Seleccion1 = True
+                SoloAvisosDeHoy = True
                 NotifyIcon1.Visible = False
                 NotifyIcon1.Visible = True
                 Post_Load()
             End If
         End If
         If Now.ToLongTimeString = Hora3 & ":" & "00" & ":" & "02" Then
-            Variable01 = 0
+            TicksEnElSegundo = 0
         End If
         If Now.ToLongTimeString = Hora4 & ":" & "00" & ":" & "01" Then
-            Variable01 += 1
-            If Variable01 = 1 Then
+            TicksEnElSegundo += 1
+            If TicksEnElSegundo = 1 Then
                 Try
                     VectorMensajesPDF.Clear()
                     VectorMensajesDF.Clear()
                 Catch ex As Exception
 
                 End Try
-                Seleccion1 = True
+                SoloAvisosDeHoy = True
                 NotifyIcon1.Visible = False
                 NotifyIcon1.Visible = True
                 Post_Load()
             End If
         End If
         If Now.ToLongTimeString = Hora4 & ":" & "00" & ":" & "02" Then
-            Variable01 = 0
+            TicksEnElSegundo = 0
         End If
         If Now.ToLongTimeString = Hora5 & ":" & "00" & ":" & "01" Then
-            Variable01 += 1
-            If Variable01 = 1 Then
+            TicksEnElSegundo += 1
+            If TicksEnElSegundo = 1 Then
                 Try
                     VectorMensajesPDF.Clear()
                     VectorMensajesDF.Clear()
                 Catch ex As Exception
 
                 End Try
-                Seleccion1 = True
+                SoloAvisosDeHoy = True
                 NotifyIcon1.Visible = False
                 NotifyIcon1.Visible = True
                 Post_Load()
             End If
         End If
         If Now.ToLongTimeString = Hora5 & ":" & "00" & ":" & "02" Then
-            Variable01 = 0
+            TicksEnElSegundo = 0
         End If
         If Now.ToLongTimeString = Hora6 & ":" & "00" & ":" & "01" Then
-            Variable01 += 1
-            If Variable01 = 1 Then
+            TicksEnElSegundo += 1
+            If TicksEnElSegundo = 1 Then
                 Try
                     VectorMensajesPDF.Clear()
                     VectorMensajesDF.Clear()
                 Catch ex As Exception
 
                 End Try
-                Seleccion1 = True
+                SoloAvisosDeHoy = True
                 NotifyIcon1.Visible = False
                 NotifyIcon1.Visible = True
                 Post_Load()
             End If
         End If
         If Now.ToLongTimeString = Hora6 & ":" & "00" & ":" & "02" Then
-            Variable01 = 0
+            TicksEnElSegundo = 0
         End If
         If Now.ToLongTimeString = Hora7 & ":" & "00" & ":" & "01" Then
-            Variable01 += 1
-            If Variable01 = 1 Then
+            TicksEnElSegundo += 1
+            If TicksEnElSegundo = 1 Then
                 Try
                     VectorMensajesPDF.Clear()
                     VectorMensajesDF.Clear()
                 Catch ex As Exception
 
                 End Try
-                Seleccion1 = True
+                SoloAvisosDeHoy = True
                 NotifyIcon1.Visible = False
                 NotifyIcon1.Visible = True
                 Post_Load()
             End If
         End If
         If Now.ToLongTimeString = Hora7 & ":" & "00" & ":" & "02" Then
-            Variable01 = 0
+            TicksEnElSegundo = 0
         End If
         If Now.ToLongTimeString = Hora8 & ":" & "00" & ":" & "01" Then
-            Variable01 += 1
-            If Variable01 = 1 Then
+            TicksEnElSegundo += 1
+            If TicksEnElSegundo = 1 Then
                 Try
                     VectorMensajesPDF.Clear()
                     VectorMensajesDF.Clear()
                 Catch ex As Exception
 
                 End Try
-                Seleccion1 = True
+                SoloAvisosDeHoy = True
                 NotifyIcon1.Visible = False
                 NotifyIcon1.Visible = True
                 Post_Load()
             End If
         End If
         If Now.ToLongTimeString = Hora8 & ":" & "00" & ":" & "02" Then
-            Variable01 = 0
+            TicksEnElSegundo = 0
         End If
     End Sub
     ''' <summary>
@@ -1427,33 +1427,33 @@ Public Class FPrincipal
         'Vector de variables que comprueban a que hora aparecerá la ventana
         Dim Hora1 As Integer = 4, Hora2 As Integer = 8, Hora3 As Integer = 12, Hora4 As Integer = 16, Hora5 As Integer = 20
         If Now.ToLongTimeString = Hora1 & ":" & "00" & ":" & "01" Then
-            Variable01 += 1
-            If Variable01 = 1 Then
+            TicksEnElSegundo += 1
+            If TicksEnElSegundo = 1 Then
                 Try
                     VectorMensajesPDF.Clear()
                     VectorMensajesDF.Clear()
                 Catch ex As Exception
 
                 End Try
-                Seleccion1 = True
+                SoloAvisosDeHoy = True
                 NotifyIcon1.Visible = False
                 NotifyIcon1.Visible = True
                 Post_Load()
             End If
         End If
         If Now.ToLongTimeString = Hora1 & ":" & "00" & ":" & "02" Then
-            Variable01 = 0
+            TicksEnElSegundo = 0
         End If
         If Now.ToLongTimeString = Hora2 & ":" & "00" & ":" & "01" Then
-            Variable01 += 1
-            If Variable01 = 1 Then
+            TicksEnElSegundo += 1
+            If TicksEnElSegundo = 1 Then
                 Try
                     VectorMensajesPDF.Clear()
                     VectorMensajesDF.Clear()
                 Catch ex As Exception
 
                 End Try
-                Seleccion1 = True
+                SoloAvisosDeHoy = True
                 NotifyIcon1.Visible = False
                 NotifyIcon1.Visible = True
                 Post_Load()
@@ -1461,18 +1461,18 @@ Public Class FPrincipal
 
         End If
         If Now.ToLongTimeString = Hora2 & ":" & "00" & ":" & "02" Then
-            Variable01 = 0
+            TicksEnElSegundo = 0
         End If
         If Now.ToLongTimeString = Hora3 & ":" & "00" & ":" & "01" Then
-            Variable01 += 1
-            If Variable01 = 1 Then
+            TicksEnElSegundo += 1
+            If TicksEnElSegundo = 1 Then
                 Try
                     VectorMensajesPDF.Clear()
                     VectorMensajesDF.Clear()
                 Catch ex As Exception
 
                 End Try
-                Seleccion1 = True
+                SoloAvisosDeHoy = True
                 NotifyIcon1.Visible = False
                 NotifyIcon1.Visible = True
                 Post_Load()
@@ -1480,18 +1480,18 @@ Public Class FPrincipal
 
         End If
         If Now.ToLongTimeString = Hora3 & ":" & "00" & ":" & "02" Then
-            Variable01 = 0
+            TicksEnElSegundo = 0
         End If
         If Now.ToLongTimeString = Hora4 & ":" & "00" & ":" & "01" Then
-            Variable01 += 1
-            If Variable01 = 1 Then
+            TicksEnElSegundo += 1
+            If TicksEnElSegundo = 1 Then
                 Try
                     VectorMensajesPDF.Clear()
                     VectorMensajesDF.Clear()
                 Catch ex As Exception
 
                 End Try
-                Seleccion1 = True
+                SoloAvisosDeHoy = True
                 NotifyIcon1.Visible = False
                 NotifyIcon1.Visible = True
                 Post_Load()
@@ -1499,18 +1499,18 @@ Public Class FPrincipal
 
         End If
         If Now.ToLongTimeString = Hora4 & ":" & "00" & ":" & "02" Then
-            Variable01 = 0
+            TicksEnElSegundo = 0
         End If
         If Now.ToLongTimeString = Hora5 & ":" & "00" & ":" & "01" Then
-            Variable01 += 1
-            If Variable01 = 1 Then
+            TicksEnElSegundo += 1
+            If TicksEnElSegundo = 1 Then
                 Try
                     VectorMensajesPDF.Clear()
                     VectorMensajesDF.Clear()
                 Catch ex As Exception
 
                 End Try
-                Seleccion1 = True
+                SoloAvisosDeHoy = True
                 NotifyIcon1.Visible = False
                 NotifyIcon1.Visible = True
                 Post_Load()
@@ -1518,7 +1518,7 @@ Public Class FPrincipal
 
         End If
         If Now.ToLongTimeString = Hora5 & ":" & "00" & ":" & "02" Then
-            Variable01 = 0
+            TicksEnElSegundo = 0
         End If
     End Sub
 
@@ -1540,8 +1540,8 @@ Public Class FPrincipal
     End Sub
 
     ''' <summary>
-    ''' Full rebuild as at start-up. Seleccion1 False recomputes both advance and day-of notices
-    ''' against the current date and restarts numbering from 1.
+    ''' Full rebuild as at start-up. SoloAvisosDeHoy False recomputes both advance and day-of
+    ''' notices against the current date and restarts numbering from 1.
     ''' </summary>
     Public Sub MuestraAvisosAvanceyHoy()
         'Vaciado del Vector previo a volver a cargar los datos.
@@ -1552,7 +1552,7 @@ Public Class FPrincipal
         Catch ex As Exception
 
         End Try
-        Seleccion1 = False
+        SoloAvisosDeHoy = False
         NotifyIcon1.Visible = False
         NotifyIcon1.Visible = True
         Post_Load()
