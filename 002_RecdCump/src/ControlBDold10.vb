@@ -35,7 +35,7 @@ Public Class ControlBDold10
             ' Llenamos nuestro DataSet con los datos
             AdapterDatos.Fill(DataDatos)
         Catch ex As Exception
-            controlbasedatos2 = True
+            ControlBaseDatos2 = True
             Idioma_002()
             Application.Exit()
             Exit Sub
@@ -51,7 +51,7 @@ Public Class ControlBDold10
                 MessageBox.Show(ex.Message, path & "\rcUpdateBD2.exe", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         Else
-            controlbasedatos2 = False   'Quiere decir que la v.BD es la correct
+            ControlBaseDatos2 = False   'Quiere decir que la v.BD es la correct
         End If
 
         Me.Close()

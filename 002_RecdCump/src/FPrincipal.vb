@@ -577,7 +577,7 @@ Public Class FPrincipal
         ' MuestraAvisosAvanceyHoy, which rebuilds the queues.
         Dim Datos() As DataRow = DataListado.Tables(0).Select   'El vector contiene números que se corresponden con la posición en el array.
         Dim Dato As DataRow
-        Dim Dia, Mes, Año As Integer
+        Dim dia, mes, año As Integer
         Dim id As Integer
         Dim tipo, nombre, parentesco, sexoE, sexoV As String
         Dim Medadurante As Integer
@@ -835,7 +835,7 @@ Public Class FPrincipal
         Next
         Dim Datos() As DataRow = DataListado.Tables(0).Select   'El vector contiene números que se corresponden con la posición en el array.
         Dim Dato As DataRow
-        Dim Dia, Mes, Año As Integer
+        Dim dia, mes, año As Integer
         Dim id As Integer
         Dim tipo, nombre, parentesco, sexoE, sexoV As String
         ' There is no Try here, so the row at CodFila1 must exist. The entry table must not be
