@@ -1,4 +1,3 @@
-Imports System
 Module MPrincipal
 
     Public Tiempo1 As Integer = 3
